@@ -138,7 +138,7 @@ Public Class FrmBeatlesCD
         ' Both lookups take the first match, so a duplicate title or album code resolves to its
         ' earliest line. Each set of arrays is parallel, indexed by file line.
         AlbumIndex = Array.IndexOf(AlbumAlbumCode, SongAlbumCode(SongIndex))
-        picAlbum.Image = Image.FromFile(ThePath & "\" & AlbumImage(AlbumIndex))
+        picAlbum.Image = Image.FromFile(Path.Combine(ThePath, AlbumImage(AlbumIndex)))
         lblTitle.Text = AlbumTitle(AlbumIndex)
 
 
