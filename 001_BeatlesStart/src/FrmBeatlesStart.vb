@@ -21,6 +21,7 @@ Public Class FrmBeatlesStart
             SongReader.Close()
         Catch ex As Exception
             MsgBox("Problem reading file with songs.")
+            SongTitle = New String() {}
             Return
         End Try
 
@@ -116,7 +117,9 @@ Public Class FrmBeatlesStart
     End Sub
 
     Private Sub btnSaveAlbum_Click(sender As Object, e As EventArgs) Handles btnSaveAlbum.Click
-        sfdAlbum.ShowDialog()
+        If sfdAlbum.ShowDialog() <> DialogResult.OK Then
+            Return
+        End If
         Dim AlbumWriter As IO.StreamWriter
 
         Try

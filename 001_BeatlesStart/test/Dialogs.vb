@@ -3,7 +3,8 @@ Imports System.Windows.Forms
 
 ''' <summary>
 ''' Answers the modal windows that open while a test acts on a form: each message box is closed and
-''' its text kept, and the save dialog is given a file name and accepted, as a user would.
+''' its text kept, and the save dialog is given a file name and accepted, or cancelled when no name is
+''' given, as a user would.
 ''' </summary>
 Public Module Dialogs
 
@@ -18,8 +19,8 @@ Public Module Dialogs
                         open.Close()
                         Return
                     ElseIf open.GetType().Name = "DialogForm" Then
-                        open.Controls.OfType(Of ComboBox)().First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = saveAs
-                        CType(open.AcceptButton, Button).PerformClick()
+                        If saveAs IsNot Nothing Then open.Controls.OfType(Of ComboBox)().First(Function(box) box.DropDownStyle = ComboBoxStyle.DropDown).Text = saveAs
+                        CType(If(saveAs Is Nothing, open.CancelButton, open.AcceptButton), Button).PerformClick()
                         Return
                     End If
                 Next

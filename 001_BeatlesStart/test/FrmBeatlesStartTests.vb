@@ -44,9 +44,10 @@ Public Class FrmBeatlesStartTests
     End Sub
 
     <Fact>
-    Public Sub Start_ReportsAMissingSongsFile()
+    Public Sub Start_ReportsAMissingSongsFileAndSearchStillAnswers()
         Assert.Equal({"Problem reading file with songs."}, Start(Nothing))
         Assert.Empty(Songs().Items)
+        Assert.Equal({"Sorry I didn't find any matches."}, Search("love"))
     End Sub
 
     <Fact>

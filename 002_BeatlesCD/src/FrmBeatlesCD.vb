@@ -145,6 +145,8 @@ Public Class FrmBeatlesCD
     End Sub
 
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
+        If lstSongs.SelectedItem Is Nothing Then Exit Sub
+
         'add to album textbox
         txtAlbum.Text &= lstSongs.SelectedItem & vbCrLf
 
@@ -166,7 +168,7 @@ Public Class FrmBeatlesCD
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         'Save the txtAlbum textbox to a file
         Try
-            sfdAlbum.ShowDialog()
+            If sfdAlbum.ShowDialog() <> DialogResult.OK Then Exit Sub
             Dim objWriter As New StreamWriter(sfdAlbum.FileName)
             objWriter.Write(txtAlbum.Text)
             objWriter.Flush()           '"flush" the output stream. 
@@ -201,5 +203,6 @@ Public Class FrmBeatlesCD
         btnAdd.Enabled = True
         btnSave.Enabled = False
         SongCount = 0
+        lblCount.Text = ""
     End Sub
 End Class

@@ -82,11 +82,14 @@ Public Class FrmBeatlesCDTests
     End Sub
 
     <Fact>
-    Public Sub Save_WritesTheAlbumToTheChosenFile()
+    Public Sub Save_WritesTheAlbumToTheChosenFileAndNothingOnCancel()
         AddTen()
         Dim chosen As String = Path.Combine(Folder, "album.txt")
         Assert.Equal({"File written to " & chosen}, Click("btnSave", chosen))
         Assert.Equal(String.Concat(Enumerable.Repeat("Penny Lane" & vbCrLf, 10)), File.ReadAllText(chosen))
+        File.WriteAllText(chosen, "kept")
+        Assert.Empty(Click("btnSave"))
+        Assert.Equal("kept", File.ReadAllText(chosen))
     End Sub
 
     <Fact>
